@@ -18,6 +18,20 @@ Public Class Form3
         AddHandler Me.Load, AddressOf Form3_Load
     End Sub
 
+    Private Sub Form3_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        xlApp.Visible = True
+        xlWorkBook = xlApp.Workbooks.Add(misValue)
+        xlWorkSheet = xlWorkBook.Worksheets(1)
+        ' Row 1 holds the column headers; the data rows follow from row 2.
+        For j = 1 To Me.DataGridView1.ColumnCount
+            xlWorkSheet.Cells(1, j) = Me.DataGridView1.Columns(j - 1).HeaderText
+        Next
+        EventDel_BeforeBookClose = New Excel.AppEvents_WorkbookBeforeCloseEventHandler(AddressOf BeforeBookClose)
+        AddHandler xlApp.WorkbookBeforeClose, EventDel_BeforeBookClose
+        Timer1.Start()
+        Timer2.Start()
+    End Sub
+
     Private Sub BeforeBookClose(ByVal Wb As Excel.Workbook, ByRef Cancel As Boolean)
         Dim theExcelAppEvent As New Runtime.InteropServices.ComAwareEventInfo(GetType(Microsoft.Office.Interop.Excel.AppEvents_Event), "WorkbookBeforeClose")
         ' Unhooked on the first call, so the last acquisition time is taken only once.
