@@ -70,13 +70,10 @@ Namespace Microsoft.Office.Interop.Excel
         End Property
 
         ' The value of the range's first cell.
-        Public Property Value As Object
+        Public ReadOnly Property Value As Object
             Get
                 Return sheet.Value(row, column)
             End Get
-            Set(ByVal v As Object)
-                sheet.Value(row, column) = v
-            End Set
         End Property
 
         Public ReadOnly Property Rows As Range
