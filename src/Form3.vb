@@ -36,7 +36,7 @@ Public Class Form3
         Dim theExcelAppEvent As New Runtime.InteropServices.ComAwareEventInfo(GetType(Microsoft.Office.Interop.Excel.AppEvents_Event), "WorkbookBeforeClose")
         ' Unhooked on the first call, so the last acquisition time is taken only once.
         theExcelAppEvent.RemoveEventHandler(Me.xlApp, EventDel_BeforeBookClose)
-        Me.tempsacq = Me.DataGridView1.Item(1, DataGridView1.RowCount - 1).Value.ToString
+        If Me.DataGridView1.RowCount > 0 Then Me.tempsacq = Me.DataGridView1.Item(1, DataGridView1.RowCount - 1).Value.ToString
         etatexcel = 1
 
     End Sub
@@ -58,22 +58,21 @@ Public Class Form3
         ' Any failure, such as a closed workbook, is swallowed so the 10 ms timer keeps ticking.
         Try
             ' Sheet rows minus one header row give the data rows already copied; with 6 used rows
-            ' that is 5, so grid row index 5 goes to sheet row 7 when the grid has 6 rows.
+            ' that is 5, so grid row index 5 goes to sheet row 7, one row a tick.
             Me.usedRowsCountxl = (xlWorkSheet.UsedRange.Rows.Count - 1)
             Me.usedRowsCountdgv = Me.DataGridView1.RowCount
             If Me.usedRowsCountdgv = Me.usedRowsCountxl Then
 
             Else : If Form2.etatreset = 0 Then
                     For i As Integer = 1 To Me.DataGridView1.ColumnCount
-                        xlWorkSheet.Cells(Me.usedRowsCountdgv + 1, i) = Me.DataGridView1.Item(i - 1, Me.usedRowsCountxl).Value.ToString
+                        xlWorkSheet.Cells(Me.usedRowsCountxl + 2, i) = Me.DataGridView1.Item(i - 1, Me.usedRowsCountxl).Value.ToString
                     Next
                 Else
 
                     For i As Integer = 1 To Me.DataGridView1.ColumnCount
-                        ' After a reset, the sheet keeps its earlier rows, so the sheet row is
-                        ' shifted down by nblignexlreset and the grid row shifted back by the same
-                        ' count.
-                        xlWorkSheet.Cells(Me.usedRowsCountdgv + 1 + Form2.nblignexlreset, i) = Me.DataGridView1.Item(i - 1, Me.usedRowsCountxl - Form2.nblignexlreset).Value.ToString
+                        ' After a reset, the sheet keeps its earlier rows, so the grid row is
+                        ' shifted back by nblignexlreset, the count of those rows.
+                        xlWorkSheet.Cells(Me.usedRowsCountxl + 2, i) = Me.DataGridView1.Item(i - 1, Me.usedRowsCountxl - Form2.nblignexlreset).Value.ToString
                     Next
                 End If
             End If

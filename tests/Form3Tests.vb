@@ -60,9 +60,10 @@ Public Class Form3Tests
     <Fact>
     Public Sub J2_RowsAreCopiedAndGoOnBelowKeptRowsAfterReset()
         Dim f = Open()
-        For r = 1 To 3
-            AddRow(f, r.ToString, (r / 10).ToString)
-        Next
+        AddRow(f, "1", "0.1")
+        ' Two rows arriving between two ticks both go in, one under the other.
+        f.DataGridView1.Rows.Add("2", "0.2")
+        AddRow(f, "3", "0.3")
         For r = 1 To 3
             Assert.Equal(r.ToString, Cell(f, r + 1, 1))
         Next
@@ -71,10 +72,11 @@ Public Class Form3Tests
         MyProject.Forms.Form2.etatreset = 1
         Pump()
         AddRow(f, "a", "1")
-        AddRow(f, "b", "2")
-        Assert.Equal(New Object() {"1", "2", "3", "a", "b"}, Enumerable.Range(2, 5).Select(Function(r) Cell(f, r, 1)).ToArray())
-        Assert.Equal("2", Cell(f, 6, 2))
-        Assert.Equal(6, f.xlWorkSheet.UsedRange.Rows.Count)
+        f.DataGridView1.Rows.Add("b", "2")
+        AddRow(f, "c", "3")
+        Assert.Equal(New Object() {"1", "2", "3", "a", "b", "c"}, Enumerable.Range(2, 6).Select(Function(r) Cell(f, r, 1)).ToArray())
+        Assert.Equal("3", Cell(f, 7, 2))
+        Assert.Equal(7, f.xlWorkSheet.UsedRange.Rows.Count)
         Assert.Empty(errors)
     End Sub
 
@@ -109,6 +111,14 @@ Public Class Form3Tests
         f.xlApp.Workbooks.Add().Close()
         Assert.Equal("1.5", f.tempsacq)
         Assert.Equal(0, f.etatexcel)
+    End Sub
+
+    <Fact>
+    Public Sub ClosingTheWorkbookWithAnEmptyGridStillSetsEtatexcel()
+        Dim f = Open()
+        f.xlWorkBook.Close()
+        Assert.Equal(1, f.etatexcel)
+        Assert.Null(f.tempsacq)
     End Sub
 
     <Fact>
