@@ -49,7 +49,7 @@ Public Class Form3Tests
     End Function
 
     <Fact>
-    Public Sub J1_OpeningConnectsToExcelWithHeaderRow()
+    Public Sub OpeningConnectsToExcelWithHeaderRow()
         Dim f = Open()
         Assert.True(f.xlApp.Visible)
         Assert.Equal("N", Cell(f, 1, 1))
@@ -58,7 +58,7 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
-    Public Sub J2_RowsAreCopiedAndGoOnBelowKeptRowsAfterReset()
+    Public Sub RowsAreCopiedAndGoOnBelowKeptRowsAfterReset()
         Dim f = Open()
         AddRow(f, "1", "0.1")
         ' Two rows arriving between two ticks both go in, one under the other.
@@ -81,7 +81,7 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
-    Public Sub J3_TempsacqFollowsLastRowOnlyInValvesModeAfterFirstLaunch()
+    Public Sub TempsacqFollowsLastRowOnlyInValvesModeAfterFirstLaunch()
         Dim f = Open()
         MyProject.Forms.Form2.Label34.Text = "Mode vannes"
         MyProject.Forms.Form2.premierlancement = 1
@@ -99,7 +99,7 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
-    Public Sub J4_ClosingTheWorkbookTakesLastTimeOnce()
+    Public Sub ClosingTheWorkbookTakesLastTimeOnce()
         Dim f = Open()
         AddRow(f, "1", "0.5")
         AddRow(f, "2", "1.5")
@@ -122,7 +122,7 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
-    Public Sub J5_ClosingTheWindowSavesSettingsAndReleasesExcel()
+    Public Sub ClosingTheWindowSavesSettingsAndReleasesExcel()
         Dim f = Open()
         Dim saved = False
         Dim onSaving As System.Configuration.SettingsSavingEventHandler = Sub(s, e) saved = True
@@ -148,7 +148,7 @@ Public Class Form3Tests
     End Sub
 
     <Fact>
-    Public Sub J6_TheProgramStartsWithTheDataWindow()
+    Public Sub TheProgramStartsWithTheDataWindow()
         Dim main As Form = Nothing
         Dim onIdle As EventHandler = Sub(s, e)
                                          main = Application.OpenForms.OfType(Of Form3)().FirstOrDefault()
